@@ -137,7 +137,7 @@ Public Class Ajouts
                     Select Case r.Next(0, 2)
                         Case 0
                             letter = CChar(lowerLetters.Substring(r2.Next(0, 25), 1))
-                            letter = CChar(returnValue.Substring(r2.Next(0, 25), 1))
+                            letter = CChar(returnValue.Substring(r2.Next(0, returnValue.Length), 1))
                         Case 1
                             letter = CChar(upperLetters.Substring(r2.Next(0, 25), 1))
                     End Select
@@ -147,7 +147,7 @@ Public Class Ajouts
                 Case 2
                     ' Lower only
                     letter = CChar(lowerLetters.Substring(r2.Next(0, 25), 1))
-                    letter = CChar(returnValue.Substring(r2.Next(0, 25), 1))
+                    letter = CChar(returnValue.Substring(r2.Next(0, returnValue.Length), 1))
             End Select
 
             Select Case content

@@ -248,6 +248,30 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Sub Job11_GeneratorFillsTheListAndCopiesOneIntoThePassword()
+        Login(Pass)
+        Dim shown = Ui.Run(Sub()
+                               Main.AddToolStripMenuItem.PerformClick()
+                               Dim form = OpenAjouts()
+                               Click(form.PictureBox2)()
+                               Assert.True(form.PictureBox1.Visible)
+                               form.NumericUpDown1.Value = 12
+                               form.NumericUpDown2.Value = 5
+                               form.NsButton7.PerformClick()
+                               Ui.WaitFor(Function() Not form.Timer5.Enabled)
+                               Dim made = form.ListBox2.Items.Cast(Of String).ToArray()
+                               Assert.Equal(5, made.Length)
+                               Assert.All(made, Sub(p) Assert.Equal(12, p.Length))
+                               form.ListBox2.SelectedIndex = 3
+                               form.CopierToolStripMenuItem.PerformClick()
+                               Assert.Equal(made(3), form.TextBox2.Text)
+                               Click(form.PictureBox1)()
+                               Assert.True(form.PictureBox2.Visible)
+                           End Sub, Ui.Answer(DialogResult.OK))
+        Assert.Equal({"5 Combinaisons de mot de passe généré !"}, shown)
+    End Sub
+
+    <Fact>
     Sub Job12_GeneratorDialogClosesWithItsButtonsAndTheBannerStartsTheEditorSite()
         Login(Pass)
         Dim form As Ajouts = Nothing
