@@ -1,6 +1,3 @@
-Imports System.Security.Cryptography
-Imports System.Text
-
 ''' <summary>
 ''' Encrypts the vault's text with Rijndael (AES-256), its key drawn from the password with a random
 ''' salt. The salt, the IV, the cipher text and an HMAC of the three are stored together in Base64,

@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-Imports Password_Manager_DALVEZA
-Imports App = Password_Manager_DALVEZA.My.MyProject
-
 ''' <summary>
 ''' One test a job of ../shared/JOBS.md, through the program's own forms and their default
 ''' instances, on a real vault file in the temporary folder.
@@ -51,6 +45,12 @@ Public Class JobTests
     Private Function Selected() As String()
         Return Main.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(r) r.Text).ToArray()
     End Function
+
+    ''' <summary>Selects the first row, if there is one, and deletes it from the context menu.</summary>
+    Private Sub DeleteFirstRow()
+        If Main.ListView1.Items.Count > 0 Then Main.ListView1.Items(0).Selected = True
+        Main.DeleteToolStripMenuItem.PerformClick()
+    End Sub
 
     Private Shared Function Click(control As Control) As Action
         Return Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
@@ -141,8 +141,7 @@ Public Class JobTests
         Seed()
         Login(Pass)
         Ui.Run(Sub()
-                   Main.ListView1.Items(0).Selected = True
-                   Main.DeleteToolStripMenuItem.PerformClick()
+                   DeleteFirstRow()
                    Assert.Equal({"site2/bob/pw2"}, Rows())
                    Assert.True(Main.save)
                End Sub)
@@ -152,20 +151,17 @@ Public Class JobTests
     Sub Job6_SaveWritesTheListThatReopensAndNeverAnEmptyOne()
         Seed()
         Login(Pass)
-        Dim shown = Ui.Run(Sub()
-                               Main.ListView1.Items(0).Selected = True
-                               Main.DeleteToolStripMenuItem.PerformClick()
-                               Main.SaveToolStripMenuItem.PerformClick()
-                               Assert.False(Main.save)
-                           End Sub, Ui.Answer(DialogResult.OK))
-        Assert.Equal({AppStrings.SavedMessage}, shown)
+        Assert.Equal({AppStrings.SavedMessage}, Ui.Run(Sub()
+                                                           DeleteFirstRow()
+                                                           Main.SaveToolStripMenuItem.PerformClick()
+                                                           Assert.False(Main.save)
+                                                       End Sub, Ui.Answer(DialogResult.OK)))
         Ui.CloseAll()
         Login(Pass)
         Dim saved = File.ReadAllText(vault)
         Assert.Empty(Ui.Run(Sub()
                                 Assert.Equal({"site2/bob/pw2"}, Rows())
-                                Main.ListView1.Items(0).Selected = True
-                                Main.DeleteToolStripMenuItem.PerformClick()
+                                DeleteFirstRow()
                                 Main.SaveToolStripMenuItem.PerformClick()
                             End Sub))
         Assert.Equal(saved, File.ReadAllText(vault))
@@ -175,20 +171,23 @@ Public Class JobTests
     Sub Job7_CloseAsksToSaveChanges()
         Seed()
         Login(Pass)
-        Dim deleteFirst As Action = Sub()
-                                        Main.ListView1.Items(0).Selected = True
-                                        Main.DeleteToolStripMenuItem.PerformClick()
-                                    End Sub
-        Ui.Run(deleteFirst)
+        Ui.Run(AddressOf DeleteFirstRow)
         Assert.Equal({AppStrings.SaveChangesQuestion}, Ui.Run(Sub() Main.Close(), Ui.Answer(DialogResult.Cancel)))
-        Ui.Run(Sub() Assert.True(Main.Visible))
+        Ui.Run(Sub()
+                   Assert.True(Main.Visible)
+                   DeleteFirstRow()
+               End Sub)
+        ' Yes writes even the empty list that is left, and the program's forms are closed.
         Assert.Equal({AppStrings.SaveChangesQuestion, AppStrings.SavedMessage}, Ui.Run(Sub() Main.Close(), Ui.Answer(DialogResult.Yes), Ui.Answer(DialogResult.OK)))
         Ui.Run(Sub() Assert.Empty(Application.OpenForms))
         Login(Pass)
-        Ui.Run(deleteFirst)
-        Assert.Equal({AppStrings.SaveChangesQuestion}, Ui.Run(Sub() Main.Close(), Ui.Answer(DialogResult.No)))
-        Login(Pass)
-        Ui.Run(Sub() Assert.Equal({"site2/bob/pw2"}, Rows()))
+        Dim saved = File.ReadAllText(vault)
+        Assert.Equal({AppStrings.SaveChangesQuestion}, Ui.Run(Sub()
+                                                                  Assert.Empty(Rows())
+                                                                  DeleteFirstRow()
+                                                                  Main.Close()
+                                                              End Sub, Ui.Answer(DialogResult.No)))
+        Assert.Equal(saved, File.ReadAllText(vault))
     End Sub
 
     <Fact>

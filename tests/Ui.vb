@@ -1,6 +1,3 @@
-Imports System.Threading
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' Runs the tests' steps on one thread that pumps Windows Forms messages, as the program's own
 ''' thread does, and answers the message boxes and dialogs that a step raises.
@@ -10,15 +7,14 @@ Module Ui
 
     Private Function StartHost() As Control
         Dim made As Control = Nothing
-        Dim ready As New ManualResetEvent(False)
-        Dim pump As New Thread(Sub()
-                                   made = New Control()
-                                   made.CreateControl()
-                                   Dim handle = made.Handle
-                                   ready.Set()
-                                   Application.Run()
-                               End Sub)
-        pump.SetApartmentState(ApartmentState.STA)
+        Dim ready As New Threading.ManualResetEvent(False)
+        Dim pump As New Threading.Thread(Sub()
+                                             made = New Control()
+                                             Dim handle = made.Handle
+                                             ready.Set()
+                                             Application.Run()
+                                         End Sub)
+        pump.SetApartmentState(Threading.ApartmentState.STA)
         pump.IsBackground = True
         pump.Start()
         ready.WaitOne()
@@ -68,7 +64,7 @@ Module Ui
         Dim limit = DateTime.Now.AddSeconds(20)
         Do Until condition() OrElse DateTime.Now > limit
             Application.DoEvents()
-            Thread.Sleep(5)
+            Threading.Thread.Sleep(5)
         Loop
     End Sub
 
