@@ -33,7 +33,7 @@ Public Class PagePrincipale
         Dim oneLine As String
         Dim args() As String
         ' One record per line. Only lines that contain the separator become rows; field 0 is the
-        ' row text and fields 1 to 3 become sub-items.
+        ' row text and fields 1 to 4 become sub-items.
         For Each oneLine In Split(s, vbNewLine)
             If oneLine.ToString.Contains(AppStrings.Separator) Then
                 'split
@@ -43,6 +43,7 @@ Public Class PagePrincipale
                 ListView1.Items(count).SubItems.Add(args(1))
                 ListView1.Items(count).SubItems.Add(args(2))
                 ListView1.Items(count).SubItems.Add(args(3))
+                ListView1.Items(count).SubItems.Add(args(4))
                 count = Val(count) + Val(AppStrings.Increment)
             End If
         Next
@@ -68,7 +69,12 @@ Public Class PagePrincipale
             ' separator.
             all = all & nom & AppStrings.Separator & utilisateur & AppStrings.Separator & mdp & AppStrings.Separator & creation & AppStrings.Separator & Url & vbNewLine
             count = Val(count) + Val(AppStrings.Increment)
+            ' A row added without creation or Url sub-items must not keep the last row's values.
+            creation = Nothing
+            Url = Nothing
         Next
+        ' Errors are skipped only for missing sub-items: a failed write must not show as saved.
+        On Error GoTo 0
         My.Computer.FileSystem.WriteAllText(path, Encryption.Rijndaelcrypt(all, pass), False)
         save = False
         ' Cleared so the next save does not append to this text.
@@ -159,7 +165,7 @@ Public Class PagePrincipale
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If ListView1.SelectedItems.Count > 0 Then
-            ListView1.SelectedItems(0).Selected = False
+            ListView1.SelectedItems.Clear()
         End If
 
         ' Ordinal, case-sensitive match on the name. Every match stays selected, and the last one
@@ -180,7 +186,7 @@ Public Class PagePrincipale
     Private Sub textBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             If ListView1.SelectedItems.Count > 0 Then
-                ListView1.SelectedItems(0).Selected = False
+                ListView1.SelectedItems.Clear()
             End If
 
             For Each item As ListViewItem In ListView1.Items
@@ -218,7 +224,8 @@ Public Class PagePrincipale
             TextBox2.SelectAll()
             ' DoDragDrop returns only when the drag ends, so the clipboard copy follows it.
             Me.TextBox2.DoDragDrop(Me.TextBox2.SelectedText, DragDropEffects.Copy Or DragDropEffects.Move)
-            Clipboard.SetText(TextBox2.Text)
+            ' Clipboard.SetText rejects empty text, so an empty box copies nothing.
+            If TextBox2.Text <> "" Then Clipboard.SetText(TextBox2.Text)
         End If
     End Sub
 
@@ -259,11 +266,12 @@ Public Class PagePrincipale
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
-        Clipboard.SetText(TextBox2.Text)
+        ' With no row selected, or an empty field, there is nothing to copy.
+        If TextBox2.Text <> "" Then Clipboard.SetText(TextBox2.Text)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Clipboard.SetText(TextBox3.Text)
+        If TextBox3.Text <> "" Then Clipboard.SetText(TextBox3.Text)
 
     End Sub
 End Class

@@ -8,6 +8,7 @@ Public Class JobTests
     Private Const Pass As String = "maître-mot"
     Private ReadOnly vault As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".dat")
     Private ReadOnly S As String = AppStrings.Separator
+    Private Const Url As String = "https://site2.example"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.CloseAll()
@@ -35,7 +36,7 @@ Public Class JobTests
     End Function
 
     Private Sub Seed()
-        File.WriteAllText(vault, Encryption.Rijndaelcrypt("site1" & S & "ann" & S & "pw1" & S & "2020" & S & vbNewLine & "site2" & S & "bob" & S & "pw2" & S & S & vbNewLine, Pass))
+        File.WriteAllText(vault, Encryption.Rijndaelcrypt("site1" & S & "ann" & S & "pw1" & S & "2020" & S & vbNewLine & "site2" & S & "bob" & S & "pw2" & S & S & Url & vbNewLine, Pass))
     End Sub
 
     Private Shared Function OpenAjouts() As Ajouts
@@ -153,14 +154,30 @@ Public Class JobTests
         Login(Pass)
         Assert.Equal({AppStrings.SavedMessage}, Ui.Run(Sub()
                                                            DeleteFirstRow()
+                                                           Main.AddToolStripMenuItem.PerformClick()
+                                                           OpenAjouts().TextBox1.Text = "site3"
+                                                           OpenAjouts().Button1.PerformClick()
                                                            Main.SaveToolStripMenuItem.PerformClick()
                                                            Assert.False(Main.save)
                                                        End Sub, Ui.Answer(DialogResult.OK)))
+        ' The loaded Url is written back, and the added row does not take it over.
+        Assert.Equal("site2" & S & "bob" & S & "pw2" & S & S & Url & vbNewLine & "site3" & S & S & S & S & vbNewLine, Encryption.RijndaelDecrypt(File.ReadAllText(vault), Pass))
         Ui.CloseAll()
         Login(Pass)
         Dim saved = File.ReadAllText(vault)
+        ' A write that fails is not shown as saved, and the list stays unsaved.
+        File.Delete(vault)
+        Directory.CreateDirectory(vault)
+        Try
+            Ui.Run(AddressOf DeleteFirstRow)
+            Assert.Throws(Of Exception)(Sub() Ui.Run(Sub() Main.SaveToolStripMenuItem.PerformClick()))
+            Ui.Run(Sub() Assert.True(Main.save))
+        Finally
+            Directory.Delete(vault)
+            File.WriteAllText(vault, saved)
+        End Try
         Assert.Empty(Ui.Run(Sub()
-                                Assert.Equal({"site2/bob/pw2"}, Rows())
+                                Assert.Equal({"site3//"}, Rows())
                                 DeleteFirstRow()
                                 Main.SaveToolStripMenuItem.PerformClick()
                             End Sub))
@@ -217,10 +234,9 @@ Public Class JobTests
                    Main.txtSearch.Text = "site"
                    Main.Button2.PerformClick()
                    Assert.Equal({"site1", "site2"}, Selected())
-                   Main.ListView1.SelectedItems.Clear()
-                   Main.txtSearch.Text = "2"
+                   Main.txtSearch.Text = "1"
                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.txtSearch, {New KeyEventArgs(Keys.Enter)})
-                   Assert.Equal({"site2"}, Selected())
+                   Assert.Equal({"site1"}, Selected())
                End Sub)
     End Sub
 
@@ -230,6 +246,9 @@ Public Class JobTests
         Login(Pass)
         Dim copied As New List(Of String)
         Dim shown = Ui.Run(Sub()
+                               ' With no row selected the fields are empty, and the buttons copy nothing.
+                               Main.Button1.PerformClick()
+                               Main.Button3.PerformClick()
                                Main.ListView1.Items(0).Selected = True
                                For Each item In {Main.UrlToolStripMenuItem, Main.NomDutilisateurToolStripMenuItem, Main.MotDePasseToolStripMenuItem}
                                    item.PerformClick()
