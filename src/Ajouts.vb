@@ -1,17 +1,17 @@
 Public Class Ajouts
     Dim edit As Boolean = False
     Dim index As Integer
-    Public Sub New(Optional ByVal Value As Integer = Nothing)
+    Public Sub New(Optional ByVal rowNumber As Integer = Nothing)
 
         ' Cet appel est requis par le concepteur.
         InitializeComponent()
 
         ' Ajoutez une initialisation quelconque après l'appel InitializeComponent().
 
-        If Value >= 1 Then
-            ' Value is a 1-based row number, so 3 edits row index 2. The default of 0 leaves the
+        If rowNumber >= 1 Then
+            ' rowNumber counts from 1, so 3 edits row index 2. The default of 0 leaves the
             ' form in add mode.
-            index = Value - 1
+            index = rowNumber - 1
             Me.Text = "Modifier"
             Button1.Text = "Modifier"
             TextBox1.Text = PagePrincipale.ListView1.Items(index).Text
@@ -121,15 +121,15 @@ Public Class Ajouts
         Dim r As New SecureRandom
         Dim r2 As New SecureRandom
         Dim r3 As New SecureRandom
-        Dim x As String = String.Empty
-        Dim returnValue As String
+        Dim result As String = String.Empty
+        Dim mixedCharacters As String
         Dim letter As Char
 
         lowerLetters = "abcdefghijkl@#$mnopqrstuvwxyz"
         upperLetters = lowerLetters.ToUpper
-        returnValue = "0123456y8XxX"
+        mixedCharacters = "0123456y8XxX"
 
-        Do Until x.Length = length
+        Do Until result.Length = length
 
             Select Case casing
                 Case 0
@@ -137,7 +137,7 @@ Public Class Ajouts
                     Select Case r.Next(0, 2)
                         Case 0
                             letter = CChar(lowerLetters.Substring(r2.Next(0, 25), 1))
-                            letter = CChar(returnValue.Substring(r2.Next(0, returnValue.Length), 1))
+                            letter = CChar(mixedCharacters.Substring(r2.Next(0, mixedCharacters.Length), 1))
                         Case 1
                             letter = CChar(upperLetters.Substring(r2.Next(0, 25), 1))
                     End Select
@@ -147,7 +147,7 @@ Public Class Ajouts
                 Case 2
                     ' Lower only
                     letter = CChar(lowerLetters.Substring(r2.Next(0, 25), 1))
-                    letter = CChar(returnValue.Substring(r2.Next(0, returnValue.Length), 1))
+                    letter = CChar(mixedCharacters.Substring(r2.Next(0, mixedCharacters.Length), 1))
             End Select
 
             Select Case content
@@ -155,21 +155,21 @@ Public Class Ajouts
                     ' Both letters and numbers
                     Select Case r.Next(0, 2)
                         Case 0
-                            x &= letter
+                            result &= letter
                         Case 1
-                            x &= r2.Next(0, 9)
+                            result &= r2.Next(0, 9)
                     End Select
                 Case 1
                     ' Numbers only
-                    x &= r2.Next(0, 9)
+                    result &= r2.Next(0, 9)
                 Case 2
                     ' Letters only
-                    x &= letter
+                    result &= letter
             End Select
 
         Loop
 
-        Return x
+        Return result
 
     End Function
 

@@ -82,7 +82,7 @@ Public Class PagePrincipale
         MsgBox(AppStrings.SavedMessage)
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, _
+    Private Sub PagePrincipale_FormClosing(sender As Object, _
     e As System.Windows.Forms.FormClosingEventArgs) _
     Handles MyBase.FormClosing
         If save Then
@@ -183,7 +183,7 @@ Public Class PagePrincipale
     ''' <summary>
     ''' Enter runs the same search as the search button.
     ''' </summary>
-    Private Sub textBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch.KeyDown
+    Private Sub txtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             If ListView1.SelectedItems.Count > 0 Then
                 ListView1.SelectedItems.Clear()
