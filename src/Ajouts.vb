@@ -58,7 +58,7 @@ Public Class Ajouts
         Do
             ' Opacity steps through 1.0, 0.8 ... 0.0, six frames over about 150 ms, blocking the
             ' UI thread.
-            Me.Opacity = CDbl(N / 100)
+            Me.Opacity = N / 100
             Me.Refresh()
             System.Threading.Thread.Sleep(25)
             N = N - 20
@@ -120,7 +120,6 @@ Public Class Ajouts
         Dim lowerLetters As String
         Dim r As New SecureRandom
         Dim r2 As New SecureRandom
-        Dim r3 As New SecureRandom
         Dim result As String = String.Empty
         Dim mixedCharacters As String
         Dim letter As Char

@@ -35,7 +35,7 @@ Public Class PagePrincipale
         ' One record per line. Only lines that contain the separator become rows; field 0 is the
         ' row text and fields 1 to 4 become sub-items.
         For Each oneLine In Split(s, vbNewLine)
-            If oneLine.ToString.Contains(AppStrings.Separator) Then
+            If oneLine.Contains(AppStrings.Separator) Then
                 'split
                 On Error Resume Next
                 args = Split(oneLine, AppStrings.Separator)
@@ -44,7 +44,7 @@ Public Class PagePrincipale
                 ListView1.Items(count).SubItems.Add(args(2))
                 ListView1.Items(count).SubItems.Add(args(3))
                 ListView1.Items(count).SubItems.Add(args(4))
-                count = Val(count) + Val(AppStrings.Increment)
+                count += AppStrings.Increment
             End If
         Next
     End Sub
@@ -68,7 +68,7 @@ Public Class PagePrincipale
             ' Each record is five fields: name, user, password, creation and Url, joined by the
             ' separator.
             all = all & nom & AppStrings.Separator & utilisateur & AppStrings.Separator & mdp & AppStrings.Separator & creation & AppStrings.Separator & Url & vbNewLine
-            count = Val(count) + Val(AppStrings.Increment)
+            count += AppStrings.Increment
             ' A row added without creation or Url sub-items must not keep the last row's values.
             creation = Nothing
             Url = Nothing
@@ -255,7 +255,6 @@ Public Class PagePrincipale
             TextBox3.Text = ListView1.SelectedItems(0).SubItems(2).Text
 
             Clipboard.SetText(TextBox3.Text)
-            TextBox3.Text = TextBox3.Text
             MsgBox(AppStrings.PasswordCopiedMessage)
         Catch
         End Try
